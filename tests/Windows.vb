@@ -1,0 +1,59 @@
+Imports Windows_Booster_2
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Opens the program's windows as its start does and drives them through their own controls.
+''' </summary>
+Module Windows
+    Function Open(Of T As {Form, New})() As T
+        Dim window As New T()
+        window.Show()
+        Return window
+    End Function
+
+    Function Find(Of T As Control)(window As Form, name As String) As T
+        Return CType(window.Controls(name), T)
+    End Function
+End Module
+
+Public Class StartTests
+    <Fact>
+    Sub EachWindowOpensWithItsImagesAndText()
+        Using cleanup = Open(Of Cleanup)(), services = Open(Of Windows_Service)(), about = Open(Of about)()
+            Assert.Equal(128, Find(Of PictureBox)(cleanup, "PictureBox1").Image.Width)
+            Assert.Equal(128, Find(Of PictureBox)(services, "PictureBox1").Image.Width)
+            Assert.Equal("Clean", Find(Of Button)(cleanup, "Cleanbtn").Text)
+            Assert.Equal("STOP", Find(Of Button)(services, "Button1").Text)
+            Assert.Contains("ver 1.1", Find(Of RichTextBox)(about, "RichTextBox1").Text)
+        End Using
+    End Sub
+End Class
+
+Public Class CheckAllTests
+    Private ReadOnly cleanupOptions As String() = {"CheckBox1", "CheckBox3", "CheckBox4", "CheckBox5", "CheckBox6", "CheckBox7", "CheckBox8", "CheckBox9", "CheckBox10", "CheckBox11"}
+    Private ReadOnly serviceBoxes As String() = {"disableIPbox", "CheckBox2", "CheckBox3", "CheckBox4", "CheckBox5", "CheckBox6", "CheckBox7", "CheckBox8", "CheckBox9", "CheckBox10"}
+
+    <Fact>
+    Sub CleanupCheckAllTicksAndUnticksTheTenOptions()
+        Using cleanup = Open(Of Cleanup)()
+            Find(Of CheckBox)(cleanup, "CheckBox13").Checked = True
+            Assert.All(cleanupOptions, Sub(name) Assert.True(Find(Of CheckBox)(cleanup, name).Checked, name))
+            Find(Of CheckBox)(cleanup, "CheckBox13").Checked = False
+            Assert.All(cleanupOptions, Sub(name) Assert.False(Find(Of CheckBox)(cleanup, name).Checked, name))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub ServicesCheckAllTicksAndUnticksTheTenServicesAndLeavesTheStartupBoxes()
+        Using services = Open(Of Windows_Service)()
+            Find(Of CheckBox)(services, "disablestartup").Checked = True
+            Find(Of CheckBox)(services, "CheckAllbox").Checked = True
+            Assert.All(serviceBoxes, Sub(name) Assert.True(Find(Of CheckBox)(services, name).Checked, name))
+            Find(Of CheckBox)(services, "CheckAllbox").Checked = False
+            Assert.All(serviceBoxes, Sub(name) Assert.False(Find(Of CheckBox)(services, name).Checked, name))
+            Assert.True(Find(Of CheckBox)(services, "disablestartup").Checked)
+            Assert.False(Find(Of CheckBox)(services, "Automatic").Checked)
+        End Using
+    End Sub
+End Class
