@@ -17,12 +17,12 @@ Public Class Cleanup
     Private Sub EmptyRecycleBin()
         Dim lTmpHwnd As Integer
         Dim lTmpResult As Integer
-        Dim sPass As String
+        Dim sPass As String = ""
         ' The form's window handle is passed so any progress dialog shell32 shows is owned by this
         ' form.
         lTmpHwnd = Handle.ToInt32
-        ' sPass is never assigned, so a null root path is sent, which empties the recycle bin on
-        ' every drive. The flags suppress the confirmation prompt and the sound, but the progress
+        ' sPass is an empty root path, which empties the recycle bin on every drive. The flags
+        ' suppress the confirmation prompt and the sound, but the progress
         ' dialog still shows because SHERB_NOPROGRESSUI is left out.
         lTmpResult = SHEmptyRecycleBin(lTmpHwnd, sPass, _
                                        SHERB_NOCONFIRMATION Or SHERB_NOSOUND)

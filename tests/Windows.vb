@@ -57,3 +57,45 @@ Public Class CheckAllTests
         End Using
     End Sub
 End Class
+
+''' <summary>
+''' A fresh folder for one test: the current folder, XDG_DATA_HOME (the local application data and
+''' the trash) and PATH with stubs/ first, all put back on Dispose.
+''' </summary>
+Class Sandbox
+    Implements IDisposable
+
+    ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    ReadOnly savedFolder As String = Environment.CurrentDirectory
+    ReadOnly savedPath As String = Environment.GetEnvironmentVariable("PATH")
+    ReadOnly savedData As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
+
+    Sub New()
+        IO.Directory.CreateDirectory(IO.Path.Combine(Folder, "data"))
+        Environment.CurrentDirectory = Folder
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", IO.Path.Combine(Folder, "data"))
+        Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
+        Environment.SetEnvironmentVariable("PATH", stubs & ":" & savedPath)
+    End Sub
+
+    ''' <summary>The local application data folder plus a Windows tail, as Cleanup builds it.</summary>
+    Function Data(tail As String) As String
+        Return IO.Path.Combine(Folder, "data") & tail
+    End Function
+
+    ''' <summary>Creates the folder with two loose files and a subfolder that holds one.</summary>
+    Function Filled(path As String) As String
+        IO.Directory.CreateDirectory(IO.Path.Combine(path, "sub"))
+        For Each name In {"a.tmp", "b.tmp", IO.Path.Combine("sub", "c.tmp")}
+            IO.File.WriteAllText(IO.Path.Combine(path, name), "x")
+        Next
+        Return path
+    End Function
+
+    Sub Dispose() Implements IDisposable.Dispose
+        Environment.CurrentDirectory = savedFolder
+        Environment.SetEnvironmentVariable("PATH", savedPath)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", savedData)
+        IO.Directory.Delete(Folder, True)
+    End Sub
+End Class
