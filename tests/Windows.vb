@@ -70,12 +70,13 @@ Class Sandbox
     ReadOnly savedPath As String = Environment.GetEnvironmentVariable("PATH")
     ReadOnly savedData As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
 
+    Friend Shared ReadOnly Stubs As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
+
     Sub New()
         IO.Directory.CreateDirectory(IO.Path.Combine(Folder, "data"))
         Environment.CurrentDirectory = Folder
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", IO.Path.Combine(Folder, "data"))
-        Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
-        Environment.SetEnvironmentVariable("PATH", stubs & ":" & savedPath)
+        Environment.SetEnvironmentVariable("PATH", Stubs & ":" & savedPath)
     End Sub
 
     ''' <summary>The local application data folder plus a Windows tail, as Cleanup builds it.</summary>
