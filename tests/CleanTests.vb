@@ -3,12 +3,7 @@ Imports Windows_Booster_2
 
 Public Class CleanTests
     Private Shared Sub Clean(ParamArray options As String())
-        Using cleanup = Open(Of Cleanup)()
-            For Each name In options
-                Find(Of CheckBox)(cleanup, name).Checked = True
-            Next
-            Find(Of Button)(cleanup, "Cleanbtn").PerformClick()
-        End Using
+        Clicked(Of Cleanup)("Cleanbtn", options).Dispose()
     End Sub
 
     <Fact>

@@ -4,12 +4,7 @@ Imports Windows_Booster_2
 
 Public Class StopTests
     Private Shared Function StopTicked(ParamArray boxes As String()) As Windows_Service
-        Dim services = Open(Of Windows_Service)()
-        For Each name In boxes
-            Find(Of CheckBox)(services, name).Checked = True
-        Next
-        Find(Of Button)(services, "Button1").PerformClick()
-        Return services
+        Return Clicked(Of Windows_Service)("Button1", boxes)
     End Function
 
     <Fact>

@@ -12,6 +12,16 @@ Module Windows
         Return window
     End Function
 
+    ''' <summary>Opens the window, ticks the boxes and clicks the button, as a user does.</summary>
+    Function Clicked(Of T As {Form, New})(button As String, ParamArray boxes As String()) As T
+        Dim window = Open(Of T)()
+        For Each name In boxes
+            Find(Of CheckBox)(window, name).Checked = True
+        Next
+        Find(Of Button)(window, button).PerformClick()
+        Return window
+    End Function
+
     Function Find(Of T As Control)(window As Form, name As String) As T
         Return CType(window.Controls(name), T)
     End Function
