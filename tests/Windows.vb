@@ -38,6 +38,28 @@ Public Class StartTests
             Assert.Contains("ver 1.1", Find(Of RichTextBox)(about, "RichTextBox1").Text)
         End Using
     End Sub
+
+    <Theory>
+    <InlineData(Nothing, "Cleanup")>
+    <InlineData("cleanup", "Cleanup")>
+    <InlineData("services", "Windows_Service")>
+    <InlineData("about", "about")>
+    Sub TheStartRunsTheWindowThatTheFirstArgumentNames(argument As String, window As String)
+        Dim opened As String = Nothing
+        Dim closeFirstWindow As EventHandler =
+            Sub()
+                If opened IsNot Nothing Then Return
+                opened = Application.OpenForms(0).Name
+                Application.OpenForms(0).Close()
+            End Sub
+        AddHandler Application.Idle, closeFirstWindow
+        Try
+            GetType(Cleanup).Assembly.EntryPoint.Invoke(Nothing, {If(argument Is Nothing, New String() {}, {argument})})
+        Finally
+            RemoveHandler Application.Idle, closeFirstWindow
+        End Try
+        Assert.Equal(window, opened)
+    End Sub
 End Class
 
 Public Class CheckAllTests
