@@ -98,6 +98,7 @@ Class Sandbox
     Implements IDisposable
 
     ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+    ReadOnly dataFolder As String = IO.Path.Combine(Folder, "data")
     ReadOnly savedFolder As String = Environment.CurrentDirectory
     ReadOnly savedPath As String = Environment.GetEnvironmentVariable("PATH")
     ReadOnly savedData As String = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
@@ -105,15 +106,15 @@ Class Sandbox
     Friend Shared ReadOnly Stubs As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
 
     Sub New()
-        IO.Directory.CreateDirectory(IO.Path.Combine(Folder, "data"))
+        IO.Directory.CreateDirectory(dataFolder)
         Environment.CurrentDirectory = Folder
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", IO.Path.Combine(Folder, "data"))
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", dataFolder)
         Environment.SetEnvironmentVariable("PATH", Stubs & ":" & savedPath)
     End Sub
 
     ''' <summary>The local application data folder plus a Windows tail, as Cleanup builds it.</summary>
     Function Data(tail As String) As String
-        Return IO.Path.Combine(Folder, "data") & tail
+        Return dataFolder & tail
     End Function
 
     ''' <summary>Creates the folder with two loose files and a subfolder that holds one.</summary>

@@ -17,13 +17,14 @@ int SHEmptyRecycleBinA(int hwnd, char *root_path, int flags)
     const char *data = getenv("XDG_DATA_HOME");
     const char *home = getenv("HOME");
     const char *parts[] = { "files", "info" };
-    char path[4096];
+    char trash[4096], path[4096 + 8];
 
+    if (data && *data)
+        snprintf(trash, sizeof trash, "%s/Trash", data);
+    else
+        snprintf(trash, sizeof trash, "%s/.local/share/Trash", home ? home : "");
     for (int i = 0; i < 2; i++) {
-        if (data && *data)
-            snprintf(path, sizeof path, "%s/Trash/%s", data, parts[i]);
-        else
-            snprintf(path, sizeof path, "%s/.local/share/Trash/%s", home ? home : "", parts[i]);
+        snprintf(path, sizeof path, "%s/%s", trash, parts[i]);
         nftw(path, remove_entry, 16, FTW_DEPTH | FTW_PHYS);
     }
     return 0;
