@@ -107,10 +107,13 @@ Public Class Cleanup
             ProgressBar1.Value = 20
             Try
 
-                ' Only files directly in the folder are deleted, and subfolders are left. The
-                ' first exception ends this folder's loop and is swallowed, so later files stay.
-                For Each strfile As String In Directory.GetFiles(locdb)
-                    File.Delete(strfile)
+                ' Only files directly in the folder are deleted, and subfolders are left. A file
+                ' that cannot be deleted is skipped, and the later files still go.
+                For Each strfile As String In Directory.GetFiles(locdble)
+                    Try
+                        File.Delete(strfile)
+                    Catch ex As Exception
+                    End Try
                 Next
             Catch ex As Exception
 
@@ -130,7 +133,10 @@ Public Class Cleanup
             Try
 
                 For Each strfile As String In Directory.GetFiles(lochd)
-                    File.Delete(strfile)
+                    Try
+                        File.Delete(strfile)
+                    Catch ex As Exception
+                    End Try
                 Next
             Catch ex As Exception
 
@@ -157,7 +163,10 @@ Public Class Cleanup
                 ' Only loose files in Profiles are removed, and files inside each profile folder
                 ' are not touched.
                 For Each strfile As String In Directory.GetFiles(locff)
-                    File.Delete(strfile)
+                    Try
+                        File.Delete(strfile)
+                    Catch ex As Exception
+                    End Try
                 Next
             Catch ex As Exception
 
@@ -178,7 +187,10 @@ Public Class Cleanup
             Try
 
                 For Each strfile As String In Directory.GetFiles(locwsc)
-                    File.Delete(strfile)
+                    Try
+                        File.Delete(strfile)
+                    Catch ex As Exception
+                    End Try
                 Next
             Catch ex As Exception
 
@@ -268,8 +280,10 @@ Public Class Cleanup
 
         End If
 
-        Shell("cmd.exe /c rmdir /s /q C:\Users\%username%\AppData\Roaming\Microsoft\Windows\Recent", AppWinStyle.Hide, True, 2000)
-        Shell("cmd.exe /c md C:\Users\%username%\AppData\Roaming\Microsoft\Windows\Recent", AppWinStyle.Hide, True, 2000)
+        If CheckBox11.Checked = True Then
+            Shell("cmd.exe /c rmdir /s /q C:\Users\%username%\AppData\Roaming\Microsoft\Windows\Recent", AppWinStyle.Hide, True, 2000)
+            Shell("cmd.exe /c md C:\Users\%username%\AppData\Roaming\Microsoft\Windows\Recent", AppWinStyle.Hide, True, 2000)
+        End If
 
 
     End Sub

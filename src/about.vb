@@ -7,8 +7,8 @@ Public Class about
         ProgressBar2.Enabled = True
         ProgressBar2.Value = 10
 
-        Dim Username As String = "ftpuser"
-        Dim Password As String = "YOUR_FTP_PASSWORD"
+        Dim Username As String = System.Configuration.ConfigurationManager.AppSettings("FtpUsername")
+        Dim Password As String = System.Configuration.ConfigurationManager.AppSettings("FtpPassword")
         Dim WebFileName As String = "ftp://ftpuser@updates.example/public_html/Windows7booster.txt"
         Dim LocalFileName As String = "C:\Windows\TWindows7booster\version.txt"
         Dim ShowUI As Boolean = False
@@ -27,7 +27,7 @@ Public Class about
         Try
             Dim fileReader As String
             ' Runs even after a failed download, so a copy left by an earlier check decides; with
-            ' no copy, the labels stay unchanged.
+            ' no copy or no folder, the labels stay unchanged.
             fileReader = File.ReadAllText("C:\Windows\TWindows7booster\version.txt")
             ProgressBar2.Value = 30
             ProgressBar2.Value = 40
@@ -42,6 +42,7 @@ Public Class about
             End If
             Cursor.Current = Cursors.Default
         Catch ex As FileNotFoundException
+        Catch ex As DirectoryNotFoundException
         End Try
     End Sub
 

@@ -9,7 +9,7 @@ Public Class CleanTests
     <Fact>
     Sub EachFolderOptionDeletesTheLooseFilesOfItsFolderAndLeavesItsSubfolders()
         Using box As New Sandbox()
-            Dim folders = {box.Filled(box.Data("\Temp")), box.Filled("C:\Windows\temp"),
+            Dim folders = {box.Filled(box.Data("\Microsoft\Windows\Temporary Internet Files")), box.Filled("C:\Windows\temp"),
                            box.Filled(box.Data("\Mozilla\Firefox\Profiles")), box.Filled("C:\Windows\SoftwareDistribution\Download")}
             Clean("CheckBox1", "CheckBox3", "CheckBox5", "CheckBox7")
             For Each folder In folders
@@ -32,12 +32,12 @@ Public Class CleanTests
     End Sub
 
     <Fact>
-    Sub FlushDnsClearRamAndRenewIpHandTheirCommandsToCmd()
+    Sub FlushDnsClearRamAndRenewIpHandTheirCommandsToCmdAndNoOther()
         Using New Sandbox()
             Clean("CheckBox8", "CheckBox9", "CheckBox10")
             Assert.Equal({"/c ipconfig /flushdns",
                           "/c C:\Windows\system32\rundll32.exe advapi32.dll,ProcessIdleTasks",
-                          "/c ipconfig /renew"}, File.ReadAllLines("cmd.log").Take(3))
+                          "/c ipconfig /renew"}, File.ReadAllLines("cmd.log"))
         End Using
     End Sub
 
