@@ -7,7 +7,7 @@ Imports Microsoft.Win32
 ''' </summary>
 Public Class Windows_Service
     'IP HELPER
-    Private Sub publicip()
+    Private Sub IPHelper()
         ' Maximum is set before any Value because a Value outside Minimum..Maximum throws
         ' ArgumentOutOfRangeException. The fixed steps 10, 20, 30 and 40 fill the bar in quarters.
         ProgressBar1.Maximum = 40
@@ -44,7 +44,7 @@ Public Class Windows_Service
     ''' Sets IP Helper (iphlpsvc) to start Disabled on later boots. It does not stop the running
     ''' instance.
     ''' </summary>
-    Private Sub Publicip_Disablestartup()
+    Private Sub IPHelper_Disablestartup()
         ProgressBar1.Maximum = 40
         ProgressBar1.Minimum = 0
         ProgressBar1.Enabled = True
@@ -68,7 +68,7 @@ Public Class Windows_Service
     ''' <summary>
     ''' Sets iphlpsvc to start Automatic (Start = 2). It does not start the service now.
     ''' </summary>
-    Private Sub Publicip_Automatic()
+    Private Sub IPHelper_Automatic()
         ProgressBar1.Maximum = 40
         ProgressBar1.Minimum = 0
         ProgressBar1.Enabled = True
@@ -108,7 +108,7 @@ Public Class Windows_Service
 
     ''' <summary>
     ''' Writes Start = 4 (Disabled) for WPCSvc. A failure is uncaught, as in
-    ''' Publicip_Disablestartup.
+    ''' IPHelper_Disablestartup.
     ''' </summary>
     Private Sub parentalControls_Disablestartup()
         ProgressBar1.Maximum = 40
@@ -581,7 +581,7 @@ Public Class Windows_Service
 
     End Sub
     ''' <summary>
-    ''' Stops the Fax service the same way as publicip.
+    ''' Stops the Fax service the same way as IPHelper.
     ''' </summary>
     Private Sub Fax()
         ProgressBar1.Maximum = 40
@@ -675,17 +675,17 @@ Public Class Windows_Service
         ' the later 2 overwrites the 4, so the service ends as Automatic. The restart notice
         ' appears for any ticked service, even when it was only stopped.
         If disableIPbox.Checked Then 'IP Helper
-            publicip()
+            IPHelper()
             Label1.Show()
         End If
         ' VB "And" evaluates both sides (it is not AndAlso). With plain Boolean properties the
         ' result is the same.
         If disableIPbox.Checked And disablestartup.Checked Then
-            Publicip_Disablestartup()
+            IPHelper_Disablestartup()
             Label1.Show()
         End If
         If disableIPbox.Checked And Automatic.Checked Then
-            Publicip_Automatic()
+            IPHelper_Automatic()
             Label1.Show()
         End If
         ' The services are handled in this fixed order, not in the order of the form layout. Each
