@@ -27,7 +27,7 @@ Partial Class about
         Me.updatenotavailable = New System.Windows.Forms.Label()
         Me.updateavailable = New System.Windows.Forms.Label()
         Me.ProgressBar2 = New System.Windows.Forms.ProgressBar()
-        Me.Cleanbtn = New System.Windows.Forms.Button()
+        Me.Updatebtn = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'RichTextBox1
@@ -68,16 +68,16 @@ Partial Class about
         Me.ProgressBar2.Size = New System.Drawing.Size(399, 12)
         Me.ProgressBar2.TabIndex = 63
         '
-        'Cleanbtn
+        'Updatebtn
         '
-        Me.Cleanbtn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Cleanbtn.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Cleanbtn.Location = New System.Drawing.Point(13, 127)
-        Me.Cleanbtn.Name = "Cleanbtn"
-        Me.Cleanbtn.Size = New System.Drawing.Size(399, 23)
-        Me.Cleanbtn.TabIndex = 62
-        Me.Cleanbtn.Text = "Check For Updates"
-        Me.Cleanbtn.UseVisualStyleBackColor = True
+        Me.Updatebtn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Updatebtn.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Updatebtn.Location = New System.Drawing.Point(13, 127)
+        Me.Updatebtn.Name = "Updatebtn"
+        Me.Updatebtn.Size = New System.Drawing.Size(399, 23)
+        Me.Updatebtn.TabIndex = 62
+        Me.Updatebtn.Text = "Check For Updates"
+        Me.Updatebtn.UseVisualStyleBackColor = True
         '
         'about
         '
@@ -87,7 +87,7 @@ Partial Class about
         Me.Controls.Add(Me.updatenotavailable)
         Me.Controls.Add(Me.updateavailable)
         Me.Controls.Add(Me.ProgressBar2)
-        Me.Controls.Add(Me.Cleanbtn)
+        Me.Controls.Add(Me.Updatebtn)
         Me.Controls.Add(Me.RichTextBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.MaximizeBox = False
@@ -102,5 +102,5 @@ Partial Class about
     Friend WithEvents updatenotavailable As System.Windows.Forms.Label
     Friend WithEvents updateavailable As System.Windows.Forms.Label
     Friend WithEvents ProgressBar2 As System.Windows.Forms.ProgressBar
-    Friend WithEvents Cleanbtn As System.Windows.Forms.Button
+    Friend WithEvents Updatebtn As System.Windows.Forms.Button
 End Class

@@ -50,7 +50,7 @@ Public Class about
 
     End Sub
 
-    Private Sub Cleanbtn_Click(sender As Object, e As EventArgs) Handles Cleanbtn.Click
+    Private Sub Updatebtn_Click(sender As Object, e As EventArgs) Handles Updatebtn.Click
         updatebooster()
 
     End Sub

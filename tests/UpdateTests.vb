@@ -14,7 +14,7 @@ Public Class UpdateTests
             Using server = Process.Start("/usr/bin/python3", Sandbox.Stubs & "/ftp/server.py site")
                 Try
                     WaitForPort21()
-                    Using about = Clicked(Of about)("Cleanbtn")
+                    Using about = Clicked(Of about)("Updatebtn")
                         Assert.Equal(newest, Find(Of Label)(about, "updatenotavailable").Visible)
                         Assert.Equal(Not newest, Find(Of Label)(about, "updateavailable").Visible)
                     End Using
