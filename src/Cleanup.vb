@@ -70,7 +70,6 @@ Public Class Cleanup
     ''' </summary>
     Private Sub Cleanbtn_Click(sender As System.Object, e As System.EventArgs) Handles Cleanbtn.Click
 
-        Dim locdb As String
         Dim locdble As String
         Dim loccl As String
         Dim lochd As String
@@ -81,7 +80,6 @@ Public Class Cleanup
         ' The per-user paths are built from the local application data folder, while the Windows
         ' temp and update download paths are fixed on drive C.
         loccl = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-        locdb = loccl & "\Temp"
         locdble = loccl & "\Microsoft\Windows\Temporary Internet Files"
         lochd = "C:\Windows\temp"
         locff = loccl & "\Mozilla\Firefox\Profiles"
